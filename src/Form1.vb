@@ -236,7 +236,7 @@ Public Class Form1
             Dim dirinfoAC0 As New DirectoryInfo(My.Settings.drive & ":\" & "music")
             Dim dirinfoAC1 As New DirectoryInfo(My.Settings.drive & ":\" & "picture")
             Dim dirinfoAC2 As New DirectoryInfo(My.Settings.drive & ":\" & "video")
-            Dim dirinfoAC3 As New DirectoryInfo(My.Settings.drive & ":\" & "ISO")
+            Dim dirinfoAC3 As New DirectoryInfo(My.Settings.drive & ":\" & "iso")
 
             CheckedListBox1.Items.Add("________________________________________________")
             Dim dirinfo0 As DirectoryInfo

@@ -22,7 +22,7 @@ Public MustInherit Class FormTest
     End Function
 
     ''' <summary>Writes an MP3 of a little over the given seconds: silent MPEG-1 Layer III frames at 128 kbit/s.</summary>
-    Protected Function Mp3(ByVal filePath As String, ByVal seconds As Integer) As String
+    Protected Sub Mp3(ByVal filePath As String, ByVal seconds As Integer)
         Dim frame(416) As Byte
         frame(0) = &HFF : frame(1) = &HFB : frame(2) = &H90
         Using stream As FileStream = IO.File.Create(Path.Combine(Folder, filePath))
@@ -30,8 +30,7 @@ Public MustInherit Class FormTest
                 stream.Write(frame, 0, frame.Length)
             Next
         End Using
-        Return Path.Combine(Folder, filePath)
-    End Function
+    End Sub
 
     Protected Function ShowForm1() As Form1
         Dim form As Form1 = Global.Elephant.My.MyProject.Forms.Form1

@@ -146,6 +146,8 @@ Public Class Form1
             totDir = Directory.GetDirectories(My.Settings.homroot, "*", SearchOption.AllDirectories).Length
             HomebrewDir = Directory.GetDirectories(My.Settings.homroot, "*", SearchOption.AllDirectories)
 
+            CheckedListBox1.Items.Clear()
+
             For bc = 0 To totDir - 1
                 tA = HomebrewDir(bc)
                 If HomebrewDir(bc).Contains("%") Then

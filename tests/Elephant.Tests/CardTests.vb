@@ -44,10 +44,10 @@ Public Class CardTests
         Make("home/Game%", "EBOOT.PBP")
         Settings.homroot = Make("home")
         Dim form As Form1 = ShowForm1()
+        form.Button4.PerformClick()
         For Each file As String In {"a.mp3", "p.jpg", "v.mp4", "g.cso", "unchecked.mp3"}
             form.CheckedListBox1.Items.Add(Path.Combine(Folder, "media", file))
         Next
-        form.Button4.PerformClick()
         For i As Integer = 0 To form.CheckedListBox1.Items.Count - 1
             form.CheckedListBox1.SetItemChecked(i, Not form.CheckedListBox1.Items(i).ToString.EndsWith("unchecked.mp3") AndAlso Not form.CheckedListBox1.Items(i).ToString.EndsWith("data"))
         Next

@@ -26,13 +26,12 @@ Public Class ListTests
     End Sub
 
     <Fact>
-    Public Sub HomebrewAddsEveryFolderWithoutPercent()
+    Public Sub HomebrewListsEveryFolderWithoutPercent()
         Make("home/Game/data")
         Make("home/Game%/data")
         Settings.homroot = Make("home")
         Dim form As Form1 = ShowForm1()
-        form.CheckedListBox1.Items.Add(Path.Combine(Folder, "kept"))
-        AssertLists(form, form.Button4, "kept", "home/Game", "home/Game/data")
+        AssertLists(form, form.Button4, "home/Game", "home/Game/data")
     End Sub
 
     <Fact>

@@ -10,8 +10,8 @@ Public Class Form1
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         loadMusic()
-        ' Sync is enabled here and disabled by the card view, whose list lines are text, not file
-        ' paths.
+        ' Each list button enables sync, which the card view disables, as its list lines are text,
+        ' not file paths.
         Button15.Enabled = True
     End Sub
 
@@ -57,6 +57,7 @@ Public Class Form1
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         loadPhotos()
+        Button15.Enabled = True
     End Sub
     Private Sub loadPhotos()
         Try
@@ -130,10 +131,12 @@ Public Class Form1
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         loadVideo()
+        Button15.Enabled = True
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         loadHomebrew()
+        Button15.Enabled = True
     End Sub
     Private Sub loadHomebrew()
         Try
@@ -216,6 +219,7 @@ Public Class Form1
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         loadIso()
+        Button15.Enabled = True
     End Sub
 
     Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click

@@ -2,7 +2,9 @@ Public Class ListTests
     Inherits FormTest
 
     Private Sub AssertLists(ByVal form As Form1, ByVal button As Button, ByVal ParamArray files As String())
+        form.Button15.Enabled = False
         button.PerformClick()
+        Assert.True(form.Button15.Enabled)
         Assert.Equal(files.Select(Function(file) Path.Combine(Folder, file)).OrderBy(Function(file) file), Items(form))
     End Sub
 
@@ -17,9 +19,7 @@ Public Class ListTests
         Settings.isroot = Make("iso", "g.iso")
         Make("iso/sub", "h.cso", "i.zip")
         Dim form As Form1 = ShowForm1()
-        form.Button15.Enabled = False
         AssertLists(form, form.Button1, "music/a.mp3", "music/sub/b.wma")
-        Assert.True(form.Button15.Enabled)
         AssertLists(form, form.Button2, "photos/p.png", "photos/r.bmp", "photos/sub/q.jpg")
         AssertLists(form, form.Button3, "video/sub/v.mp4")
         AssertLists(form, form.Button5, "iso/g.iso", "iso/sub/h.cso")

@@ -321,9 +321,9 @@ Public Class Form1
         End If
         Button12.BackgroundImage = My.Resources.spelen
         Try
-            ' Only .mp3 and .wma start playback. With nothing selected, SelectedItem is Nothing
-            ' and the catch ends the click silently.
-            If CheckedListBox1.SelectedItem.ToString.EndsWith(".mp3") OrElse CheckedListBox1.SelectedItem.ToString.EndsWith(".wma") Then
+            ' Only .mp3 and .wma, in either letter case, start playback. With nothing selected,
+            ' SelectedItem is Nothing and the catch ends the click silently.
+            If CheckedListBox1.SelectedItem.ToString.ToLower.EndsWith(".mp3") OrElse CheckedListBox1.SelectedItem.ToString.ToLower.EndsWith(".wma") Then
                 MP.currentMedia = MP.mediaCollection.add(CheckedListBox1.SelectedItem.ToString)
                 MP.Ctlcontrols.play()
                 Label1.Text = MP.currentMedia.name
@@ -356,21 +356,21 @@ Public Class Form1
             strFile = New FileInfo(CheckedListBox1.CheckedItems(i))
             dirinfo0 = New DirectoryInfo(CheckedListBox1.CheckedItems(i))
 
-            If strFile.ToString.EndsWith(".mp3") OrElse strFile.ToString.EndsWith(".wma") Then
+            If strFile.ToString.ToLower.EndsWith(".mp3") OrElse strFile.ToString.ToLower.EndsWith(".wma") Then
                 strFile.CopyTo(My.Settings.drive & ":\" & "music\" & strFile.Name, True)
                 ' The progress values are fixed steps per file type, not a share of the items
                 ' done. The bar is reset to 0 after the loop.
                 ProgressBar1.Value = 40
             Else
-                If strFile.ToString.EndsWith(".png") OrElse strFile.ToString.EndsWith(".jpg") OrElse strFile.ToString.EndsWith("bmp") Then
+                If strFile.ToString.ToLower.EndsWith(".png") OrElse strFile.ToString.ToLower.EndsWith(".jpg") OrElse strFile.ToString.ToLower.EndsWith("bmp") Then
                     strFile.CopyTo(My.Settings.drive & ":\" & "picture\" & strFile.Name, True)
                     ProgressBar1.Value = 50
                 Else
-                    If strFile.ToString.EndsWith(".mp4") Then
+                    If strFile.ToString.ToLower.EndsWith(".mp4") Then
                         strFile.CopyTo(My.Settings.drive & ":\" & "video\" & strFile.Name, True)
                         ProgressBar1.Value = 60
                     Else
-                        If strFile.ToString.EndsWith(".iso") OrElse strFile.ToString.EndsWith(".cso") Then
+                        If strFile.ToString.ToLower.EndsWith(".iso") OrElse strFile.ToString.ToLower.EndsWith(".cso") Then
                             strFile.CopyTo(My.Settings.drive & ":\" & "iso\" & strFile.Name, True)
                             ProgressBar1.Value = 80
                         Else

@@ -39,13 +39,13 @@ Public Class CardTests
         Next
         Make("card:/PSP/GAME", "stale.txt")
         Make("card:/PSP/GAME/OldGame", "keep.txt")
-        Make("media", "a.mp3", "p.jpg", "v.mp4", "g.cso", "unchecked.mp3")
+        Make("media", "a.mp3", "B.MP3", "p.jpg", "v.mp4", "g.cso", "unchecked.mp3")
         Make("home/Game/data", "x.dat")
         Make("home/Game%", "EBOOT.PBP")
         Settings.homroot = Make("home")
         Dim form As Form1 = ShowForm1()
         form.Button4.PerformClick()
-        For Each file As String In {"a.mp3", "p.jpg", "v.mp4", "g.cso", "unchecked.mp3"}
+        For Each file As String In {"a.mp3", "B.MP3", "p.jpg", "v.mp4", "g.cso", "unchecked.mp3"}
             form.CheckedListBox1.Items.Add(Path.Combine(Folder, "media", file))
         Next
         For i As Integer = 0 To form.CheckedListBox1.Items.Count - 1
@@ -53,7 +53,7 @@ Public Class CardTests
         Next
         form.Button15.PerformClick()
         Dim card As String = Path.Combine(Folder, "card:")
-        Assert.Equal({"iso/g.cso", "music/a.mp3", "picture/p.jpg", "video/v.mp4",
+        Assert.Equal({"iso/g.cso", "music/a.mp3", "music/B.MP3", "picture/p.jpg", "video/v.mp4",
                       "PSP/GAME/Game%/EBOOT.PBP", "PSP/GAME/Game/data/x.dat", "PSP/GAME/OldGame/keep.txt"}.OrderBy(Function(file) file),
                      Directory.GetFiles(card, "*", SearchOption.AllDirectories).Select(Function(file) file.Substring(card.Length + 1)).OrderBy(Function(file) file))
         Assert.Equal(0, form.ProgressBar1.Value)

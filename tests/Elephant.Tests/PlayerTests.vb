@@ -17,12 +17,14 @@ Public Class PlayerTests
 
     <Fact>
     Public Sub PlayPausesAndResumes()
-        Dim form As Form1 = ShowMusic(5)
+        Dim form As Form1 = ShowMusic()
+        Mp3("music/B.MP3", 5)
+        form.CheckedListBox1.Items.Add(Path.Combine(Folder, "music", "B.MP3"))
         form.Button12.PerformClick()
         Assert.Equal("File Name", form.Label1.Text)
         form.CheckedListBox1.SelectedIndex = 0
         form.Button12.PerformClick()
-        Assert.Equal("a", form.Label1.Text)
+        Assert.Equal("B", form.Label1.Text)
         Assert.Equal("00:05", form.Label3.Text)
         Assert.Equal(WMPLib.WMPPlayState.wmppsPlaying, form.MP.playState)
         form.Button12.PerformClick()

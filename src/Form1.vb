@@ -499,7 +499,9 @@ Public Class Form1
     End Sub
 
     Private Sub previous()
-        ' Stops at the first item. It does not wrap.
+        ' Stops at the first item. It does not wrap. An index beyond a shorter list loaded since
+        ' steps back to that list's last item.
+        If currentitem > CheckedListBox1.Items.Count Then currentitem = CheckedListBox1.Items.Count
         If currentitem > 0 Then
             currentitem -= 1
             CheckedListBox1.SelectedIndex = currentitem

@@ -45,6 +45,12 @@ Public Class PlayerTests
             Assert.Equal(NameAt(form, stepTo.Item2), form.Label1.Text)
             Assert.Equal(NameAt(form, stepTo.Item2), form.MP.currentMedia.name)
         Next
+        form.Button13.PerformClick()
+        form.Button13.PerformClick()
+        Settings.mroot = Make("short", "z.mp3")
+        form.Button1.PerformClick()
+        form.Button11.PerformClick()
+        Assert.Equal("z", form.Label1.Text)
     End Sub
 
     <Fact>

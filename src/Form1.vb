@@ -186,29 +186,29 @@ Public Class Form1
     Private Sub loadIso()
         Try
 
-            Dim mp3Files, wmaFiles As String()
+            Dim isoFiles, csoFiles As String()
 
-            Dim totMP3, totWMA As Integer
+            Dim totIso, totCso As Integer
             Dim bc As Integer
             Dim tA As String
             'Get Total ISO's
-            totMP3 = Directory.GetFiles(My.Settings.isroot, "*.iso", SearchOption.AllDirectories).Length
+            totIso = Directory.GetFiles(My.Settings.isroot, "*.iso", SearchOption.AllDirectories).Length
             'Fill Array
-            mp3Files = Directory.GetFiles(My.Settings.isroot, "*.iso", SearchOption.AllDirectories)
+            isoFiles = Directory.GetFiles(My.Settings.isroot, "*.iso", SearchOption.AllDirectories)
 
             'Get The Total CSO's
-            totWMA = Directory.GetFiles(My.Settings.isroot, "*.cso", SearchOption.AllDirectories).Length
+            totCso = Directory.GetFiles(My.Settings.isroot, "*.cso", SearchOption.AllDirectories).Length
             'Fill Array
-            wmaFiles = Directory.GetFiles(My.Settings.isroot, "*.cso", SearchOption.AllDirectories)
+            csoFiles = Directory.GetFiles(My.Settings.isroot, "*.cso", SearchOption.AllDirectories)
 
             CheckedListBox1.Items.Clear()
 
-            For bc = 0 To totMP3 - 1
-                tA = mp3Files(bc)
+            For bc = 0 To totIso - 1
+                tA = isoFiles(bc)
                 CheckedListBox1.Items.Add(tA)
             Next
-            For bc = 0 To totWMA - 1
-                tA = wmaFiles(bc)
+            For bc = 0 To totCso - 1
+                tA = csoFiles(bc)
                 CheckedListBox1.Items.Add(tA)
             Next
         Catch

@@ -24,7 +24,6 @@ Public Class Form1
 
             Dim totMP3, totWMA As Integer
             Dim bc As Integer
-            Dim tA As String
             'Get Total MP3's
             totMP3 = Directory.GetFiles(My.Settings.mroot, "*.mp3", SearchOption.AllDirectories).Length
             'Fill Array
@@ -38,12 +37,10 @@ Public Class Form1
             CheckedListBox1.Items.Clear()
 
             For bc = 0 To totMP3 - 1
-                tA = mp3Files(bc)
-                CheckedListBox1.Items.Add(tA)
+                CheckedListBox1.Items.Add(mp3Files(bc))
             Next
             For bc = 0 To totWMA - 1
-                tA = wmaFiles(bc)
-                CheckedListBox1.Items.Add(tA)
+                CheckedListBox1.Items.Add(wmaFiles(bc))
             Next
         Catch
             'Errors With Files
@@ -66,7 +63,6 @@ Public Class Form1
 
             Dim totPic, totJpg, totBmp As Integer
             Dim bc As Integer
-            Dim tA As String
             'Get Total PNG's
             totPic = Directory.GetFiles(My.Settings.proot, "*.png", SearchOption.AllDirectories).Length
             'Fill Array
@@ -85,17 +81,14 @@ Public Class Form1
             CheckedListBox1.Items.Clear()
 
             For bc = 0 To totPic - 1
-                tA = picFiles(bc)
-                CheckedListBox1.Items.Add(tA)
+                CheckedListBox1.Items.Add(picFiles(bc))
             Next
 
             For bc = 0 To totJpg - 1
-                tA = jpgFiles(bc)
-                CheckedListBox1.Items.Add(tA)
+                CheckedListBox1.Items.Add(jpgFiles(bc))
             Next
             For bc = 0 To totBmp - 1
-                tA = bmpFiles(bc)
-                CheckedListBox1.Items.Add(tA)
+                CheckedListBox1.Items.Add(bmpFiles(bc))
             Next
         Catch
             'Errors With Files
@@ -110,7 +103,6 @@ Public Class Form1
 
             Dim totMP4 As Integer
             Dim bc As Integer
-            Dim tA As String
             'Get Total MP4's
             totMP4 = Directory.GetFiles(My.Settings.vroot, "*.mp4", SearchOption.AllDirectories).Length
             'Fill Array
@@ -120,8 +112,7 @@ Public Class Form1
             CheckedListBox1.Items.Clear()
 
             For bc = 0 To totMP4 - 1
-                tA = mp4Files(bc)
-                CheckedListBox1.Items.Add(tA)
+                CheckedListBox1.Items.Add(mp4Files(bc))
             Next
         Catch
             'Errors With Files
@@ -143,7 +134,6 @@ Public Class Form1
             Dim HomebrewDir As String()
             Dim totDir As Integer
             Dim bc As Integer
-            Dim tA As String
             ' AllDirectories lists nested folders as well as top-level ones. The "%" test below
             ' checks the whole path, so anything under a "%" folder is skipped too.
             totDir = Directory.GetDirectories(My.Settings.homroot, "*", SearchOption.AllDirectories).Length
@@ -152,11 +142,10 @@ Public Class Form1
             CheckedListBox1.Items.Clear()
 
             For bc = 0 To totDir - 1
-                tA = HomebrewDir(bc)
                 If HomebrewDir(bc).Contains("%") Then
                     'nothing to import removed %  directories from homebrew import
                 Else
-                    CheckedListBox1.Items.Add(tA)
+                    CheckedListBox1.Items.Add(HomebrewDir(bc))
                 End If
             Next
         Catch
@@ -190,7 +179,6 @@ Public Class Form1
 
             Dim totIso, totCso As Integer
             Dim bc As Integer
-            Dim tA As String
             'Get Total ISO's
             totIso = Directory.GetFiles(My.Settings.isroot, "*.iso", SearchOption.AllDirectories).Length
             'Fill Array
@@ -204,12 +192,10 @@ Public Class Form1
             CheckedListBox1.Items.Clear()
 
             For bc = 0 To totIso - 1
-                tA = isoFiles(bc)
-                CheckedListBox1.Items.Add(tA)
+                CheckedListBox1.Items.Add(isoFiles(bc))
             Next
             For bc = 0 To totCso - 1
-                tA = csoFiles(bc)
-                CheckedListBox1.Items.Add(tA)
+                CheckedListBox1.Items.Add(csoFiles(bc))
             Next
         Catch
             'Errors With Files
@@ -482,10 +468,8 @@ Public Class Form1
     End Sub
 
     Private Sub nexts()
-        Dim r As Integer
-        r = CheckedListBox1.Items.Count
         ' Stops at the last item. It does not wrap, so auto-advance ends there.
-        If currentitem < r - 1 Then
+        If currentitem < CheckedListBox1.Items.Count - 1 Then
             currentitem += 1
             CheckedListBox1.SelectedIndex = currentitem
             MP.currentMedia = MP.mediaCollection.add(CheckedListBox1.SelectedItem.ToString)

@@ -219,7 +219,7 @@ Public Class Form1
             ' On a drive that is not ready, VolumeLabel throws. The outer catch then leaves the
             ' list with just the first line.
             CheckedListBox1.Items.Add("PSP Connected: " & psp.IsReady.ToString)
-            CheckedListBox1.Items.Add("Volume Label: " & psp.VolumeLabel.ToString)
+            CheckedListBox1.Items.Add("Volume Label: " & psp.VolumeLabel)
             CheckedListBox1.Items.Add("________________________________________________")
             ' TotalSize and the free-space values are in bytes.
             CheckedListBox1.Items.Add("Total Capacity: " & psp.TotalSize.ToString)
@@ -236,7 +236,7 @@ Public Class Form1
                 dirinfo0 = New DirectoryInfo(My.Settings.drive & ":\" & "music")
                 ' GetFiles is not recursive, so only files directly in the folder are counted. A
                 ' missing folder throws DirectoryNotFoundException, and the catch creates it.
-                CheckedListBox1.Items.Add("Number of Songs on your PSP: " & (dirinfo0.GetFiles("*.mp3").Length + dirinfo0.GetFiles("*.wma").Length)).ToString()
+                CheckedListBox1.Items.Add("Number of Songs on your PSP: " & (dirinfo0.GetFiles("*.mp3").Length + dirinfo0.GetFiles("*.wma").Length))
             Catch
                 MessageBox.Show("Elephant could not find the music folder on your PSP system. Elephant will create it now", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 dirinfoAC0.Create()
@@ -252,7 +252,7 @@ Public Class Form1
             Dim dirinfo2 As DirectoryInfo
             Try
                 dirinfo2 = New DirectoryInfo(My.Settings.drive & ":\" & "video")
-                CheckedListBox1.Items.Add("Number of videos on your PSP: " & (dirinfo2.GetFiles("*.mp4").Length)).ToString()
+                CheckedListBox1.Items.Add("Number of videos on your PSP: " & (dirinfo2.GetFiles("*.mp4").Length))
             Catch
                 MessageBox.Show("Elephant could not find the video folder on your PSP system. Elephant will create it now", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 dirinfoAC2.Create()
@@ -260,7 +260,7 @@ Public Class Form1
             Dim dirinfo3 As DirectoryInfo
             Try
                 dirinfo3 = New DirectoryInfo(My.Settings.drive & ":\" & "iso")
-                CheckedListBox1.Items.Add("Number of ISO's on your PSP: " & (dirinfo3.GetFiles("*.iso").Length + dirinfo3.GetFiles("*.cso").Length)).ToString()
+                CheckedListBox1.Items.Add("Number of ISO's on your PSP: " & (dirinfo3.GetFiles("*.iso").Length + dirinfo3.GetFiles("*.cso").Length))
             Catch
                 MessageBox.Show("Elephant could not find the ISO folder on your PSP system. Elephant will create it now", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 dirinfoAC3.Create()
@@ -276,7 +276,7 @@ Public Class Form1
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         CheckPsp()
         Try
-            Label2.Text = MP.Ctlcontrols.currentPositionString.ToString
+            Label2.Text = MP.Ctlcontrols.currentPositionString
         Catch ex As Exception
         End Try
         ' Label1 keeps its designer text until a track has been loaded. This stops the timer from
@@ -313,7 +313,7 @@ Public Class Form1
                 MP.currentMedia = MP.mediaCollection.add(CheckedListBox1.SelectedItem.ToString)
                 MP.Ctlcontrols.play()
                 Label1.Text = MP.currentMedia.name
-                Label3.Text = MP.currentMedia.durationString.ToString
+                Label3.Text = MP.currentMedia.durationString
 
             End If
 
@@ -474,7 +474,7 @@ Public Class Form1
             CheckedListBox1.SelectedIndex = currentitem
             MP.currentMedia = MP.mediaCollection.add(CheckedListBox1.SelectedItem.ToString)
             Label1.Text = MP.currentMedia.name
-            Label3.Text = MP.currentMedia.durationString.ToString
+            Label3.Text = MP.currentMedia.durationString
         End If
     End Sub
 
@@ -491,7 +491,7 @@ Public Class Form1
             CheckedListBox1.SelectedIndex = currentitem
             MP.currentMedia = MP.mediaCollection.add(CheckedListBox1.SelectedItem.ToString)
             Label1.Text = MP.currentMedia.name
-            Label3.Text = MP.currentMedia.durationString.ToString
+            Label3.Text = MP.currentMedia.durationString
 
         End If
     End Sub

@@ -59,14 +59,14 @@ Public Class Form1
     Private Sub loadPhotos()
         Try
 
-            Dim picFiles, jpgFiles, bmpFiles As String()
+            Dim pngFiles, jpgFiles, bmpFiles As String()
 
-            Dim totPic, totJpg, totBmp As Integer
+            Dim totPng, totJpg, totBmp As Integer
             Dim bc As Integer
             'Get Total PNG's
-            totPic = Directory.GetFiles(My.Settings.proot, "*.png", SearchOption.AllDirectories).Length
+            totPng = Directory.GetFiles(My.Settings.proot, "*.png", SearchOption.AllDirectories).Length
             'Fill Array
-            picFiles = Directory.GetFiles(My.Settings.proot, "*.png", SearchOption.AllDirectories)
+            pngFiles = Directory.GetFiles(My.Settings.proot, "*.png", SearchOption.AllDirectories)
 
             'Get The Total JPG's
             totJpg = Directory.GetFiles(My.Settings.proot, "*.jpg", SearchOption.AllDirectories).Length
@@ -80,8 +80,8 @@ Public Class Form1
 
             CheckedListBox1.Items.Clear()
 
-            For bc = 0 To totPic - 1
-                CheckedListBox1.Items.Add(picFiles(bc))
+            For bc = 0 To totPng - 1
+                CheckedListBox1.Items.Add(pngFiles(bc))
             Next
 
             For bc = 0 To totJpg - 1
